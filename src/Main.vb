@@ -13,7 +13,7 @@ Public Class Main
 		End If
 
 		' Reads back the width that clChange_Click stores.
-		Dim Value = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\WCBR", "", "")
+		Dim Value = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\WCBR", "", 0)
 		If Not Value = 0 Then nudWidth.Value = Value
 	End Sub
 
