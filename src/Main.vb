@@ -28,9 +28,9 @@ Public Class Main
 	Private Sub clRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clRestore.Click
 		My.Computer.Registry.LocalMachine.DeleteSubKey("Software\WCBR", False)
 		' Waits for the delete to finish before the default width is sent.
-		Shell("REG DELETE HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run /V WCBR /F", 0, True)
+		Shell("REG DELETE HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run /V WCBR /F", AppWinStyle.Hide, True)
 		nudWidth.Value = 2.333
-		Shell(String.Format("cmd /c echo 2.333333 | {0}wcbr", WD), 0, True)
+		Shell(String.Format("cmd /c echo 2.333333 | {0}wcbr", WD), AppWinStyle.Hide, True)
 	End Sub
 
 	Private Sub lllDev_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lllDev.LinkClicked
